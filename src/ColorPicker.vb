@@ -158,6 +158,8 @@ Public Class ColorPicker
         ' MousePosition is in screen coordinates, matching what CopyFromScreen expects.
         myGraphics.CopyFromScreen(New Point(MousePosition.X, MousePosition.Y), New Point(0, 0), myBitmap.Size)
         Dim Z As Color = myBitmap.GetPixel(0, 0)
+        myGraphics.Dispose()
+        myBitmap.Dispose()
         MC.BackColor = Z
         R.Text = "0" + Z.R
         G.Text = "0" + Z.G
@@ -181,6 +183,7 @@ Public Class ColorPicker
         Dim myBitmap As New Bitmap(1, 1)
         myBitmap.SetPixel(0, 0, HC.BackColor)
         Dim Z As Color = myBitmap.GetPixel(0, 0)
+        myBitmap.Dispose()
         HC.BackColor = Z
         R.Text = "0" + Z.R
         G.Text = "0" + Z.G
