@@ -196,7 +196,7 @@ Public Class ColorPicker
     End Sub
 
 
-    Private Sub Hex_Colors_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ColorPicker_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
         ' If the cursor file cannot be loaded, C1 keeps the default cursor.
         C1.Cursor = New Cursor("C:\Users\pc\Desktop\pen_i2.cur")
