@@ -23,20 +23,19 @@ Public Class ColorPicker
         If HH = "" Then
             ' Pads each channel to two hex digits so the code is always six characters. For R=10,
             ' G=0, B=255 it gives "0A00FF".
-            Dim Y As String = Hex(R.Text)
-            If Y.Length = 1 Then
-                Y = "0" & Y
+            Dim HexR As String = Hex(R.Text)
+            If HexR.Length = 1 Then
+                HexR = "0" & HexR
             End If
-            Dim U As String = Hex(G.Text)
-            If U.Length = 1 Then
-                U = "0" & U
+            Dim HexG As String = Hex(G.Text)
+            If HexG.Length = 1 Then
+                HexG = "0" & HexG
             End If
-            Dim I As String = Hex(B.Text)
-            If I.Length = 1 Then
-                I = "0" & I
+            Dim HexB As String = Hex(B.Text)
+            If HexB.Length = 1 Then
+                HexB = "0" & HexB
             End If
-            Dim x As String = Y & U & I
-            HexC.Text = x
+            HexC.Text = HexR & HexG & HexB
         End If
 
         ' MM is "M" while the pointer is over C1. The kept swatch HC then stays put while MC
@@ -72,20 +71,19 @@ Public Class ColorPicker
         End If
 
         If HH = "" Then
-            Dim Y As String = Hex(R.Text)
-            If Y.Length = 1 Then
-                Y = "0" & Y
+            Dim HexR As String = Hex(R.Text)
+            If HexR.Length = 1 Then
+                HexR = "0" & HexR
             End If
-            Dim U As String = Hex(G.Text)
-            If U.Length = 1 Then
-                U = "0" & U
+            Dim HexG As String = Hex(G.Text)
+            If HexG.Length = 1 Then
+                HexG = "0" & HexG
             End If
-            Dim I As String = Hex(B.Text)
-            If I.Length = 1 Then
-                I = "0" & I
+            Dim HexB As String = Hex(B.Text)
+            If HexB.Length = 1 Then
+                HexB = "0" & HexB
             End If
-            Dim x As String = Y & U & I
-            HexC.Text = x
+            HexC.Text = HexR & HexG & HexB
         End If
         If MM <> "M" Then
             HC.BackColor = Color.FromArgb(R.Text, G.Text, B.Text)
@@ -114,20 +112,19 @@ Public Class ColorPicker
         End If
 
         If HH = "" Then
-            Dim Y As String = Hex(R.Text)
-            If Y.Length = 1 Then
-                Y = "0" & Y
+            Dim HexR As String = Hex(R.Text)
+            If HexR.Length = 1 Then
+                HexR = "0" & HexR
             End If
-            Dim U As String = Hex(G.Text)
-            If U.Length = 1 Then
-                U = "0" & U
+            Dim HexG As String = Hex(G.Text)
+            If HexG.Length = 1 Then
+                HexG = "0" & HexG
             End If
-            Dim I As String = Hex(B.Text)
-            If I.Length = 1 Then
-                I = "0" & I
+            Dim HexB As String = Hex(B.Text)
+            If HexB.Length = 1 Then
+                HexB = "0" & HexB
             End If
-            Dim x As String = Y & U & I
-            HexC.Text = x
+            HexC.Text = HexR & HexG & HexB
         End If
 
         If MM <> "M" Then
