@@ -153,14 +153,14 @@ Public Class ColorPicker
         Dim myBitmap As New Bitmap(1, 1)
         Dim myGraphics As Graphics = Graphics.FromImage(myBitmap)
         ' MousePosition is in screen coordinates, matching what CopyFromScreen expects.
-        myGraphics.CopyFromScreen(New Point(MousePosition.X, MousePosition.Y), New Point(0, 0), myBitmap.Size)
-        Dim Z As Color = myBitmap.GetPixel(0, 0)
+        myGraphics.CopyFromScreen(MousePosition, New Point(0, 0), myBitmap.Size)
+        Dim Pixel As Color = myBitmap.GetPixel(0, 0)
         myGraphics.Dispose()
         myBitmap.Dispose()
-        MC.BackColor = Z
-        R.Text = "0" + Z.R
-        G.Text = "0" + Z.G
-        B.Text = "0" + Z.B
+        MC.BackColor = Pixel
+        R.Text = "0" + Pixel.R
+        G.Text = "0" + Pixel.G
+        B.Text = "0" + Pixel.B
         Timer1.Stop()
     End Sub
     Private Sub C1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles C1.MouseMove
@@ -179,12 +179,12 @@ Public Class ColorPicker
         On Error Resume Next
         Dim myBitmap As New Bitmap(1, 1)
         myBitmap.SetPixel(0, 0, HC.BackColor)
-        Dim Z As Color = myBitmap.GetPixel(0, 0)
+        Dim Pixel As Color = myBitmap.GetPixel(0, 0)
         myBitmap.Dispose()
-        HC.BackColor = Z
-        R.Text = "0" + Z.R
-        G.Text = "0" + Z.G
-        B.Text = "0" + Z.B
+        HC.BackColor = Pixel
+        R.Text = "0" + Pixel.R
+        G.Text = "0" + Pixel.G
+        B.Text = "0" + Pixel.B
         Timer1.Stop()
         MM = ""
     End Sub
